@@ -1,0 +1,24 @@
+Public Class frmMain
+
+    Private Sub btnLoop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoop.Click
+        ' Never exits and runs on the UI thread, so the window stops responding until the process
+        ' ends.
+        While True
+
+        End While
+    End Sub
+
+    Private Sub btnError_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnError.Click
+        Dim exc As New Exception()
+        ' Left uncaught, so it reaches the application's unhandled-exception handling.
+        Throw exc
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        MessageBox.Show("[...]")
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        MessageBox.Show("Nah that aint exist, yet")
+    End Sub
+End Class
