@@ -59,6 +59,8 @@ Public Class frmMain
         txtOut.AppendText("Restarting now...")
         log("crashed", Now())
         server.Kill()
+        ' Kill only asks the process to end; wait so the old instance is gone before the new one starts.
+        server.WaitForExit()
 
         ' Start on the same Process object relaunches its stored file with the "recovered"
         ' argument.
