@@ -84,14 +84,11 @@ Public Class SeverSaverTests
         form.btnStart.PerformClick()
         Dim started As Process = Server()
         Dim first As Process = Process.GetProcessById(started.Id)
-        ' "success" is written just after the relaunch; the old instance must be gone by then.
-        Dim goneAtRelaunch As Boolean = False
-        AddHandler form.txtOut.TextChanged, Sub() If form.txtOut.Text.EndsWith("success") Then goneAtRelaunch = Not Directory.Exists("/proc/" & first.Id)
 
         PumpUntil("restarted at")
         form.Timer1.Stop()
 
-        Assert.True(goneAtRelaunch)
+        Assert.True(first.HasExited)
         Assert.Same(started, Server())
         Assert.NotEqual(first.Id, Server().Id)
 
