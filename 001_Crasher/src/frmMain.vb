@@ -9,9 +9,8 @@ Public Class frmMain
     End Sub
 
     Private Sub btnError_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnError.Click
-        Dim exc As New Exception()
         ' Left uncaught, so it reaches the application's unhandled-exception handling.
-        Throw exc
+        Throw New Exception()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
