@@ -23,8 +23,7 @@ Public Class frmMain
 
     Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
         Try
-            Dim res As DialogResult = OpenFileDialog1.ShowDialog()
-            If res <> Windows.Forms.DialogResult.Cancel Then
+            If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
                 serverName = OpenFileDialog1.FileName
                 txtPath.Text = serverName
             End If
