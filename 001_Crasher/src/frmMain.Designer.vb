@@ -24,8 +24,8 @@ Partial Class frmMain
     Private Sub InitializeComponent()
         Me.btnLoop = New System.Windows.Forms.Button
         Me.btnError = New System.Windows.Forms.Button
-        Me.Button1 = New System.Windows.Forms.Button
-        Me.Button2 = New System.Windows.Forms.Button
+        Me.btnDialog = New System.Windows.Forms.Button
+        Me.btnTimerLoop = New System.Windows.Forms.Button
         Me.lblWhatItDo = New System.Windows.Forms.Label
         Me.SuspendLayout()
         '
@@ -47,23 +47,23 @@ Partial Class frmMain
         Me.btnError.Text = "Error"
         Me.btnError.UseVisualStyleBackColor = True
         '
-        'Button1
+        'btnDialog
         '
-        Me.Button1.Location = New System.Drawing.Point(12, 70)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Dialog"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnDialog.Location = New System.Drawing.Point(12, 70)
+        Me.btnDialog.Name = "btnDialog"
+        Me.btnDialog.Size = New System.Drawing.Size(75, 23)
+        Me.btnDialog.TabIndex = 2
+        Me.btnDialog.Text = "Dialog"
+        Me.btnDialog.UseVisualStyleBackColor = True
         '
-        'Button2
+        'btnTimerLoop
         '
-        Me.Button2.Location = New System.Drawing.Point(12, 99)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 23)
-        Me.Button2.TabIndex = 3
-        Me.Button2.Text = "Timer Loop"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btnTimerLoop.Location = New System.Drawing.Point(12, 99)
+        Me.btnTimerLoop.Name = "btnTimerLoop"
+        Me.btnTimerLoop.Size = New System.Drawing.Size(75, 23)
+        Me.btnTimerLoop.TabIndex = 3
+        Me.btnTimerLoop.Text = "Timer Loop"
+        Me.btnTimerLoop.UseVisualStyleBackColor = True
         '
         'lblWhatItDo
         '
@@ -80,8 +80,8 @@ Partial Class frmMain
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(284, 262)
         Me.Controls.Add(Me.lblWhatItDo)
-        Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnTimerLoop)
+        Me.Controls.Add(Me.btnDialog)
         Me.Controls.Add(Me.btnError)
         Me.Controls.Add(Me.btnLoop)
         Me.Name = "frmMain"
@@ -93,8 +93,8 @@ Partial Class frmMain
     End Sub
     Friend WithEvents btnLoop As System.Windows.Forms.Button
     Friend WithEvents btnError As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnDialog As System.Windows.Forms.Button
+    Friend WithEvents btnTimerLoop As System.Windows.Forms.Button
     Friend WithEvents lblWhatItDo As System.Windows.Forms.Label
 
 End Class

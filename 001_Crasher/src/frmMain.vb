@@ -13,11 +13,11 @@ Public Class frmMain
         Throw New Exception()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnDialog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDialog.Click
         MessageBox.Show("[...]")
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btnTimerLoop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimerLoop.Click
         MessageBox.Show("Nah that aint exist, yet")
     End Sub
 End Class
